@@ -106,6 +106,14 @@ Public Class frmSpeedTest
         End Try
     End Sub
 
+    Private Sub cmdWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWrite.Click
+        Try
+            _port.Write(txtWrite.Text & vbCr)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
     Private Sub TimerRate_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerRate.Tick
         ' TimerRate is set to 2000 ms in Load, so the count covers two seconds and is halved to
         ' give readings per second. For example, 121 readings give 60.5, shown as "60". The

@@ -79,4 +79,16 @@ Public Class frmSpeedTestTests
             Assert.False(Find(form, "chkRepeat").Checked)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WriteShowsTheAnswerToTheString()
+        Using form = OpenCom1()
+            Find(form, "cmdStart").PerformClick()
+            Pump(Function() Find(form, "txtW").Text <> "")
+            Find(form, "txtWrite").Text = "abc"
+            Find(form, "cmdWrite").PerformClick()
+            Pump(Function() Find(form, "txtW").Text.StartsWith("abc"))
+            Assert.Equal("abc           2", Find(form, "txtW").Text)
+        End Using
+    End Sub
 End Class
