@@ -1,5 +1,3 @@
-Imports System.Threading
-
 Public Class frmSpeedTestTests
     Private Shared Function Find(ByVal form As Form, ByVal name As String) As Object
         Return form.Controls(name)
