@@ -13,6 +13,7 @@ Public Class Form1
 
     Private Sub cmdOpen_Click(sender As Object, e As EventArgs) Handles cmdOpen.Click
         Try
+            If port IsNot Nothing Then port.Close()
             port = New SerialPort("COM" & txtPortNo.Text, CInt(Val(cmbBaud.Text)), Parity.None, 8, StopBits.One)
             port.Handshake = Handshake.None
             port.ReadBufferSize = 128000
@@ -25,6 +26,7 @@ Public Class Form1
     End Sub
 
     Private Sub cmdStart_Click(sender As Object, e As EventArgs) Handles cmdStart.Click
+        If port Is Nothing OrElse Not port.IsOpen Then Return
         port.ReceivedBytesThreshold = 15
         port.Write("o0w1" & vbCr)
         TimerRate.Enabled = True
@@ -58,7 +60,7 @@ Public Class Form1
             ' buffer.
             port.DiscardInBuffer()
 
-            noOfReadings_ += 1
+            Threading.Interlocked.Increment(noOfReadings_)
 
             ' Each reply sends the next request, keeping the loop going until stopped_ is set.
             port.Write("o0w1" & vbCr)
@@ -68,9 +70,8 @@ Public Class Form1
     End Sub
 
     Private Sub TimerRate_Tick(sender As Object, e As EventArgs) Handles TimerRate.Tick
-        txtRate.Text = CStr(noOfReadings_)
+        txtRate.Text = CStr(Threading.Interlocked.Exchange(noOfReadings_, 0))
         ' Cleared every 1000 ms, so 12 replies in one second display as 12.
-        noOfReadings_ = 0
     End Sub
 
     Private Sub TimerDisplay_Tick(sender As Object, e As EventArgs) Handles TimerDisplay.Tick

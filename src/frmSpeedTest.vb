@@ -118,8 +118,7 @@ Public Class frmSpeedTest
         ' TimerRate is set to 2000 ms in Load, so the count covers two seconds and is halved to
         ' give readings per second. For example, 121 readings give 60.5, shown as "60". The
         ' counter then restarts for the next interval.
-        txtRate.Text = (_noOfReadings / 2).ToString("0")
-        _noOfReadings = 0
+        txtRate.Text = (Interlocked.Exchange(_noOfReadings, 0) / 2).ToString("0")
     End Sub
 
     Private Sub TimerDisplay_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerDisplay.Tick
@@ -154,8 +153,8 @@ Public Class frmSpeedTest
                 sw = _port.ReadLine().Trim
             End If
             _sw = sw
-            _var.NewValue(_noOfReadings)
-            _noOfReadings += 1
+            _var.NewValue(Val(sw))
+            Interlocked.Increment(_noOfReadings)
             If chkRepeat.Checked Then
                 _bg.ReportProgress(0)
             End If

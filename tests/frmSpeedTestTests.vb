@@ -34,13 +34,14 @@ Public Class frmSpeedTestTests
     <Fact>
     Public Sub StartReadingWithRepeatSendsTheCommandOnEveryReply()
         Using form = OpenCom1()
+            ' The instrument answers "5;" and the count of texts answered: each reading is 5.
+            Find(form, "txtCommand").Text = "5;"
             Find(form, "chkRepeat").Checked = True
             Find(form, "cmdStart").PerformClick()
             Pump(Function() Find(form, "txtRate").Text <> "")
-            Assert.Matches("^o0s1 +\d+$", Find(form, "txtW").Text)
+            Assert.Matches("^5; +\d+$", Find(form, "txtW").Text)
             Assert.True(CInt(Find(form, "txtRate").Text) > 1)
-            Dim variance As Double
-            Assert.True(Double.TryParse(Find(form, "txtVar").Text, variance))
+            Assert.Equal("0", Find(form, "txtVar").Text)
         End Using
     End Sub
 
@@ -65,6 +66,14 @@ Public Class frmSpeedTestTests
             Find(form, "cmdClose").PerformClick()
             Assert.Equal("Port closed", Find(form, "lblMessage").Text)
             Assert.True(Find(form, "cmdOpen").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Form1StartBeforeOpenLeavesThePortAlone()
+        Using form As New Form1
+            form.Show()
+            Assert.Null(Record.Exception(Sub() Find(form, "cmdStart").PerformClick()))
         End Using
     End Sub
 
