@@ -6,13 +6,13 @@ Public Class ExpWMV
     Private _windowSize As UShort = 1
     Private _pointIndex As UInteger = 0
     Private _variance As Double = 0.0
-    Private _prevAvg As Double = 0.0F
+    Private _prevAvg As Double = 0.0
 
     Public Sub New(ByVal windowSize As UShort, ByVal jumpThreshold As Double)
         _windowSize = Math.Max(1, windowSize)
         ' A window of 9 gives a weighting of 0.2.
         _weighting = 2.0R / (1 + _windowSize)
-        _average = New ExpWMA(windowSize, 1000000)
+        _average = New ExpWMA(windowSize, jumpThreshold)
     End Sub
 
     Public Sub Reset()
@@ -30,7 +30,7 @@ Public Class ExpWMV
     Public Sub NewValue(ByVal v As Double)
         _average.NewValue(v)
         If _windowSize = 1 Then
-            _variance = 0.0F
+            _variance = 0.0
             Exit Sub
         End If
         ' Multiplying the deviation from the previous average by the deviation from the updated
