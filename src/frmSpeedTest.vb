@@ -13,10 +13,9 @@ Public Class frmSpeedTest
     Private WithEvents _bg As New BackgroundWorker
     Dim _var As New ExpWMV(50, 1000000)
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSpeedTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'set proces priority to High (note that REALTIME can crash badly, do not use it)
-        Dim proc = Diagnostics.Process.GetCurrentProcess
-        proc.PriorityClass = ProcessPriorityClass.High
+        Diagnostics.Process.GetCurrentProcess.PriorityClass = ProcessPriorityClass.High
         'set combobox selected index
         cmbBaud.SelectedIndex = 2
         ' This overrides the designer's 1000 ms. TimerRate_Tick divides by 2 to match, so both
@@ -93,7 +92,7 @@ Public Class frmSpeedTest
         Try
             'stop reader
             _bg.CancelAsync()
-            'give time to Thread2 to stop
+            'give time to the worker to stop
             Thread.Sleep(1000)
             'discard remaining data on port
             _port.DiscardInBuffer()
@@ -116,7 +115,7 @@ Public Class frmSpeedTest
 
     Private Sub TimerRate_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerRate.Tick
         ' TimerRate is set to 2000 ms in Load, so the count covers two seconds and is halved to
-        ' give readings per second. For example, 121 readings give 60.5, shown as "60". The
+        ' give readings per second. For example, 121 readings give 60.5, shown as "61". The
         ' counter then restarts for the next interval.
         txtRate.Text = (Interlocked.Exchange(_noOfReadings, 0) / 2).ToString("0")
     End Sub
@@ -142,18 +141,16 @@ Public Class frmSpeedTest
     End Sub
 
     Private Sub _bg_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles _bg.DoWork
-        Static sw As String
         ' CancellationPending is checked only after a read returns, so the loop ends after the
         ' next reply.
         Do
             'repeat loop until cancellationpending setby host thread
             If chkVBCROnly.Checked Then
-                sw = _port.ReadTo(vbCr).Trim
+                _sw = _port.ReadTo(vbCr).Trim
             Else
-                sw = _port.ReadLine().Trim
+                _sw = _port.ReadLine().Trim
             End If
-            _sw = sw
-            _var.NewValue(Val(sw))
+            _var.NewValue(Val(_sw))
             Interlocked.Increment(_noOfReadings)
             If chkRepeat.Checked Then
                 _bg.ReportProgress(0)
