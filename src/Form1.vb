@@ -14,7 +14,7 @@ Public Class Form1
     Private Sub cmdOpen_Click(sender As Object, e As EventArgs) Handles cmdOpen.Click
         Try
             If port IsNot Nothing Then port.Close()
-            port = New SerialPort("COM" & txtPortNo.Text, CInt(Val(cmbBaud.Text)), Parity.None, 8, StopBits.One)
+            port = New SerialPort("COM" & txtPortNo.Text, Val(cmbBaud.Text), Parity.None, 8, StopBits.One)
             port.Handshake = Handshake.None
             port.ReadBufferSize = 128000
             port.Open()
